@@ -947,7 +947,7 @@ DisplayError:
         Me.Cursor = Cursors.WaitCursor
         ' The mailto: prefix hands the address to the default mail program, and 1 asks for a
         ' normally shown window.
-        lngRetval = ShellExecute(0, "open", "mailto:" & PG_Email, Nothing, Nothing, 1)
+        lngRetval = ShellExecute(0, "open", "mailto:" & PG_Email, "", "", 1)
         Me.Cursor = Cursors.Default
     End Sub
 
