@@ -62,9 +62,12 @@ Public Class frmBackup
         Dim intLoc As Int16
 
         intLoc = Directory.IndexOf(":")
-        ' HardDisc takes the letter before the colon, so "E:\Backups" gives "E".
+        ' HardDisc takes the letter before the colon, so "E:\Backups" gives "E"; a folder without a
+        ' drive letter gives its root, so "/media/usb" gives "/".
         If intLoc > 0 Then
             HardDisc = Directory.Substring(0, intLoc)
+        Else
+            HardDisc = System.IO.Path.GetPathRoot(Directory)
         End If
 
         diAds = My.Computer.FileSystem.GetDriveInfo(HardDisc)
