@@ -160,6 +160,8 @@ Friend Class frmCreateNewdatabase
 		'update the connection string
 		RainDB_Connectionstring = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DataBaseName & ";"
 		RainDB_Connectionstring = RainDB_Connectionstring & "Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+		'bring the copy up to date, as a selected database is, before its Property row is written
+		Add_New_Fields(DataBaseName)
 		
 		'Now update the New Database Name.
 		'UPDATE Property table data
