@@ -205,15 +205,16 @@ FirstMthError:
         Dim MonthNo As String
         On Error GoTo DeleteMonthError
         MonthNo = CStr(Me.cmbMonths.SelectedIndex + 1)
-        ' Builds "mmyy"; e.g. March 2024 gives "03" & "24" = "0324". Year text shorter than 4
-        ' characters makes Substring fail into the handler.
+        ' Builds "mmyyyy"; e.g. March 2024 gives "03" & "2024" = "032024", so the same month of
+        ' another century is left alone. Year text shorter than 4 characters makes Substring fail
+        ' into the handler.
         If Len(MonthNo) = 1 Then
             MonthNo = "0" & MonthNo
         End If
-        MonthNo = MonthNo & Me.cmbYears.Text.Substring(2, 2).Replace("'", "''")
+        MonthNo = MonthNo & Me.cmbYears.Text.Substring(0, 4).Replace("'", "''")
         ' The month's rows are kept and only their values are blanked.
         SQL = "Update Weather_Records SET Rain_mm=0, Min_Temp=0, Max_Temp=0, Frost='', General_comments='' "
-        SQL = SQL & " WHERE Format([EventDate],'mmyy') = '" & MonthNo & "'"
+        SQL = SQL & " WHERE Format([EventDate],'mmyyyy') = '" & MonthNo & "'"
         Execute_OLEDB_Command(RainDB_Connectionstring, SQL)
         Pause(2)
         LoadScreenRecords(CStr(Me.cmbMonths.SelectedIndex + 1))
@@ -307,6 +308,17 @@ RowEnterError:
 CellValidateError:
         ' On an error e.Cancel stays False, so the edit is accepted.
         MsgBox(Err.Number & ". " & Err.Description & " (Before column update.)")
+    End Sub
+
+    Private Sub Weather_RecordsDGView_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles Weather_RecordsDGView.DataError
+        ' Mono parses the typed text before CellValidating runs: a blank clears the cell, other text
+        ' is refused with the message that CellValidating gives.
+        If Trim(CStr(Weather_RecordsDGView.CurrentCell.EditedFormattedValue)) = "" Then
+            Weather_RecordsDGView.CancelEdit()
+            Weather_RecordsDGView.CurrentCell.Value = DBNull.Value
+        Else
+            MsgBox("A numeric is required in this column.")
+        End If
     End Sub
 
     Private Sub cmdBackup_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBackup.Click
