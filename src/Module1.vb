@@ -77,24 +77,15 @@ Module Module1
   ''' creates the saved query Total_Rain_By_Month again.
   ''' </summary>
   Public Sub Add_New_Fields(ByVal DatabaseName As String)
-    Dim ds As New DataSet
-    Dim da As OleDb.OleDbDataAdapter
     On Error GoTo errLbl
-    da = New OleDb.OleDbDataAdapter("SELECT * FROM Property", RainDB_Connectionstring)
-    da.Fill(ds)
-    If Not ds.Tables(0).Columns.Contains("Registered_name") Then
+    If Not GetTable("SELECT * FROM Property").Columns.Contains("Registered_name") Then
       Execute_OLEDB_Command(RainDB_Connectionstring, "ALTER TABLE Property ADD COLUMN Registered_name TEXT(50)")
     End If
     CreateQueryNew(RainDB_Connectionstring, "SELECT Format([EventDate],'yy/mm') AS YYMM, Sum(Weather_Records.Rain_mm) AS SumOfRain_mm1" & _
       " FROM Weather_Records GROUP BY Format([EventDate],'yy/mm')", "Total_Rain_By_Month")
-exitLbl:
-    On Error Resume Next
-    ds.Dispose()
-    da.Dispose()
     Exit Sub
 errLbl:
     MsgBox(Err.Number & ". " & Err.Description & " (while updating the database " & DatabaseName & ").")
-    Resume exitLbl
   End Sub
 
   ''' <summary>
@@ -103,26 +94,19 @@ errLbl:
   ''' name; the complimentary key 98789 or a registered name make a registered single database.
   ''' </summary>
   Public Sub GetCompName()
-    Dim ds As New DataSet
-    Dim da As OleDb.OleDbDataAdapter
+    Dim Prop As DataTable
     On Error GoTo errLbl
-    da = New OleDb.OleDbDataAdapter("SELECT * FROM Property", RainDB_Connectionstring)
-    da.Fill(ds)
-    If ds.Tables(0).Rows.Count > 0 Then
-      Property_name = FixNull(ds.Tables(0).Rows(0).Item("PropertyName"), False)
-      RegoNumber = CStr(FixNull(ds.Tables(0).Rows(0).Item("Key"), True))
-      Registered_Name = FixNull(ds.Tables(0).Rows(0).Item("Registered_name"), False)
+    Prop = GetTable("SELECT * FROM Property")
+    If Prop.Rows.Count > 0 Then
+      Property_name = FixNull(Prop.Rows(0).Item("PropertyName"), False)
+      RegoNumber = CStr(FixNull(Prop.Rows(0).Item("Key"), True))
+      Registered_Name = FixNull(Prop.Rows(0).Item("Registered_name"), False)
     End If
     Multiple_Databases = Trim(Registered_Name) <> "" And Val(RegoNumber) = RegoCode(Registered_Name)
     DemoSystem = Not (Multiple_Databases Or Val(RegoNumber) = 98789 Or Trim(Registered_Name) <> "")
-exitLbl:
-    On Error Resume Next
-    ds.Dispose()
-    da.Dispose()
     Exit Sub
 errLbl:
     MsgBox(Err.Number & ". " & Err.Description & " (while reading the property details).")
-    Resume exitLbl
   End Sub
 
   ''' <summary>
@@ -143,25 +127,18 @@ errLbl:
   ''' 0 reads the use count into Times_system_Used; 1 first adds one use to the stored count.
   ''' </summary>
   Public Sub PackageUsageCount(ByVal Mode As Short)
-    Dim ds As New DataSet
-    Dim da As OleDb.OleDbDataAdapter
+    Dim Prop As DataTable
     On Error GoTo errLbl
     If Mode = 1 Then
       Execute_OLEDB_Command(RainDB_Connectionstring, "UPDATE Property SET Times_system_used = Times_system_used + 1")
     End If
-    da = New OleDb.OleDbDataAdapter("SELECT Times_system_used FROM Property", RainDB_Connectionstring)
-    da.Fill(ds)
-    If ds.Tables(0).Rows.Count > 0 Then
-      Times_system_Used = FixNull(ds.Tables(0).Rows(0).Item("Times_system_used"), True)
+    Prop = GetTable("SELECT Times_system_used FROM Property")
+    If Prop.Rows.Count > 0 Then
+      Times_system_Used = FixNull(Prop.Rows(0).Item("Times_system_used"), True)
     End If
-exitLbl:
-    On Error Resume Next
-    ds.Dispose()
-    da.Dispose()
     Exit Sub
 errLbl:
     MsgBox(Err.Number & ". " & Err.Description & " (while counting the uses of the system).")
-    Resume exitLbl
   End Sub
 
   ''' <summary>
@@ -217,28 +194,30 @@ errLbl:
   ''' Lists the years on file, and this year, in Combo, with this year selected.
   ''' </summary>
   Public Sub LoadYearComboBox(ByVal Combo As ComboBox)
-    Dim ds As New DataSet
-    Dim da As OleDb.OleDbDataAdapter
-    Dim i As Integer
+    Dim Yr As DataRow
     On Error GoTo errLbl
     Combo.Items.Clear()
-    da = New OleDb.OleDbDataAdapter("SELECT DISTINCT Format([EventDate],'yyyy') AS Yr FROM Weather_Records" & _
-      " ORDER BY Format([EventDate],'yyyy')", RainDB_Connectionstring)
-    da.Fill(ds)
-    For i = 0 To ds.Tables(0).Rows.Count - 1
-      Combo.Items.Add(CStr(ds.Tables(0).Rows(i).Item("Yr")))
-    Next i
+    For Each Yr In GetTable("SELECT DISTINCT Format([EventDate],'yyyy') AS Yr FROM Weather_Records" & _
+      " ORDER BY Format([EventDate],'yyyy')").Rows
+      Combo.Items.Add(CStr(Yr.Item("Yr")))
+    Next Yr
     If Not Combo.Items.Contains(CStr(Year(Today))) Then Combo.Items.Add(CStr(Year(Today)))
     Combo.Text = CStr(Year(Today))
-exitLbl:
-    On Error Resume Next
-    ds.Dispose()
-    da.Dispose()
     Exit Sub
 errLbl:
     MsgBox(Err.Number & ". " & Err.Description & " (while loading the years on file).")
-    Resume exitLbl
   End Sub
+
+  ''' <summary>
+  ''' The rows that SQL selects from the database in use.
+  ''' </summary>
+  Private Function GetTable(ByVal SQL As String) As DataTable
+    Dim ds As New DataSet
+    Using da As New OleDb.OleDbDataAdapter(SQL, RainDB_Connectionstring)
+      da.Fill(ds)
+    End Using
+    GetTable = ds.Tables(0)
+  End Function
 
   ''' <summary>
   ''' Turns a date built day first, "d/m/yyyy", into that Date whatever the locale.
