@@ -71,7 +71,7 @@ Module TestSupport
   Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs)
     For Each f As Form In Application.OpenForms
       Dim Asm As String = f.GetType().Assembly.GetName().Name
-      If f.Visible AndAlso (Asm = "System.Windows.Forms" OrElse Asm = "Microsoft.VisualBasic") Then
+      If f.Visible AndAlso (Asm = "System.Windows.Forms" OrElse Asm = "Microsoft.VisualBasic") AndAlso FindControls(Of Button)(f).Count > 0 Then
         Dim Reply As String = "OK"
         If Answers.Count > 0 Then
           Reply = Answers.Dequeue()
