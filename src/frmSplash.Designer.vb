@@ -328,6 +328,7 @@ Me.lblCompactMessage.Visible = False
 '
 'MenuStrip1
 '
+Me.MenuStrip1.Font = New System.Drawing.Font("Arial", 8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuselect, Me.mnuSoftwareUpdate, Me.mnuCreateDatabase, Me.mnuAbout})
 Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
 Me.MenuStrip1.Name = "MenuStrip1"

@@ -4,6 +4,7 @@ Option Explicit On
 Imports Microsoft.Win32
 Friend Class frmSplash
 	Inherits System.Windows.Forms.Form
+	Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
 	Private Sub frmSplash_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		Dim D As String
 		On Error GoTo ErrHandler
@@ -149,7 +150,7 @@ ErrHandler:
 	Private Sub Label1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Label1.Click
 		Dim Url As String
 		Url = "http://www.vendor.example/"
-        System.Diagnostics.Process.Start(Url)
+        ShellExecute(0, "open", Url, "", "", 1)
     End Sub
 	
     Private Sub cmdRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRegister.Click
@@ -224,7 +225,7 @@ ErrHandler:
 	End Sub
 
     Private Sub mnuSoftwareUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSoftwareUpdate.Click
-        System.Diagnostics.Process.Start("http://www.vendor.example/RainRecords_download1.aspx")
+        ShellExecute(0, "open", "http://www.vendor.example/RainRecords_download1.aspx", "", "", 1)
         ' Closing here also counts a use through FormClosing.
         Me.Close()
     End Sub

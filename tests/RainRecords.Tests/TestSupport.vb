@@ -19,6 +19,9 @@ Module TestSupport
   Public Function FreshDatabase() As String
     Dim Folder As String = Path.Combine(Path.GetTempPath(), "rain" & Guid.NewGuid().ToString("N"))
     Directory.CreateDirectory(Folder)
+    Seen.Clear()
+    Answers.Clear()
+    Answer()
     File.Copy(Path.Combine(ProgramFolder, "Empty_Rain.mdb"), Path.Combine(Folder, "Rain.mdb"))
     RainRecords.DataBaseName = Folder & "\Rain.mdb"
     RainRecords.RainDB_Connectionstring = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & RainRecords.DataBaseName & ";"
@@ -27,9 +30,6 @@ Module TestSupport
     RainRecords.Load_Country_Prompts(RainRecords.CountryLocale)
     RainRecords.GetCompName()
     RainRecords.PackageUsageCount(0)
-    Seen.Clear()
-    Answers.Clear()
-    Answer()
     Return Folder
   End Function
 
