@@ -197,7 +197,7 @@ ErrHandler:
 				.CheckFileExists = True
 				.Title = "Select a Cattle Database"
 				.InitialDirectory = Extract_Folder_Name(DataBaseName)
-				.Filter = "Access Databases|*.mdb"
+				.Filter = "Access Databases|*.mdb;*.MDB"
 				.FileName = ""
                 .ShowDialog()
 			End With

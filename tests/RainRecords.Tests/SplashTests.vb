@@ -294,25 +294,32 @@ Public Class SplashJobTests
   ''' <summary>
   ''' Mono's OpenFileDialog is a managed form with a file-name combo box and no text box: each time
   ''' it shows, the next name is put into that combo box, and the queued answer presses Open.
+  ''' Returns the names that its file list showed.
   ''' </summary>
-  Private Sub FileDialogNames(ByVal Dialog As CommonDialog, ByVal ParamArray Names() As String)
+  Private Function FileDialogNames(ByVal Dialog As CommonDialog, ByVal ParamArray Names() As String) As List(Of String)
     Dim Pending As New Queue(Of String)(Names)
+    Dim Listed As New List(Of String)
     Dim DialogForm As Form = CType(GetType(CommonDialog).GetField("form", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Dialog), Form)
     AddHandler DialogForm.VisibleChanged,
       Sub()
+        For Each l As ListView In FindControls(Of ListView)(DialogForm)
+          Listed.AddRange(l.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+        Next
         If Not DialogForm.Visible OrElse Pending.Count = 0 Then Return
         For Each c As ComboBox In FindControls(Of ComboBox)(DialogForm)
           If c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox) Then c.Text = Pending.Dequeue() : Return
         Next
       End Sub
-  End Sub
+    Return Listed
+  End Function
 
   <Fact>
   Public Sub J10_SelectDatabase_RefusesTemplateCancelKeepsChosenOneUpdated()
     Dim Folder As String = Nothing
     Dim f As frmSplash = Splash(Folder)
     Dim Current As String = DataBaseName
-    Dim Second As String = Path.Combine(Folder, "Second.mdb")
+    ' Named as Create names a database, so the dialog must list it beside .mdb files.
+    Dim Second As String = Path.Combine(Folder, "Second.MDB")
     File.Copy(Path.Combine(ProgramFolder, "Empty_Rain.mdb"), Second)
     ExecOn(Second, "UPDATE Property SET PropertyName = 'Creek Site', Key = 98789")
     ' A copy under the template's name, so that a failing refusal cannot spoil the real one.
@@ -324,12 +331,14 @@ Public Class SplashJobTests
     Assert.Equal(Current, DataBaseName)
     Assert.Contains(Current, RainDB_Connectionstring)
     f.mnuselect.Enabled = True
-    FileDialogNames(f.cdlFileOpen, Template, Second)
+    Dim Listed As List(Of String) = FileDialogNames(f.cdlFileOpen, Template, Second)
     Answer("Open", "OK", "Open")
     f.mnuselect.PerformClick()
     NoSurprises()
     Assert.Equal(4, Seen.Count)
     Assert.Equal("Invalid database|" & Template & " is a template database used by the system. Please re-select.", Seen(2))
+    Assert.Contains("Second.MDB", Listed)
+    Assert.Contains("Rain.mdb", Listed)
     Assert.Equal(Second, DataBaseName)
     Assert.Equal("Database: " & Second, f.lblDatabasename.Text)
     Assert.Contains("Data Source=" & Second & ";", RainDB_Connectionstring)
