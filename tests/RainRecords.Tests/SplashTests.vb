@@ -294,7 +294,7 @@ Public Class SplashJobTests
   ''' <summary>
   ''' Mono's OpenFileDialog is a managed form with a file-name combo box and no text box: each time
   ''' it shows, the next name is put into that combo box, and the queued answer presses Open.
-  ''' Returns the names that its file list showed.
+  ''' Returns the names that its file list showed, read as it shows and hides (Mono fills the list after showing).
   ''' </summary>
   Private Function FileDialogNames(ByVal Dialog As CommonDialog, ByVal ParamArray Names() As String) As List(Of String)
     Dim Pending As New Queue(Of String)(Names)
