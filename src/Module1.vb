@@ -151,7 +151,7 @@ errLbl:
     TempName = Extract_Folder_Name(DbName) & "\Compact_temp.mdb"
     If ShowMessage Then
       frmSplash.lblCompactMessage.Visible = True
-      frmSplash.Refresh()
+      Application.DoEvents()
     End If
     If System.IO.File.Exists(TempName) Then Kill(TempName)
     JetEngine = CreateObject("JRO.JetEngine")
