@@ -137,8 +137,9 @@ L0:
 L1:
 
         ' When no earlier backup is at the destination, reading its length raises error 53, and
-        ' execution resumes at the next line, so lngOldFileSize stays 0.
-        If Err.Number = 53 Then
+        ' execution resumes at the next line, so lngOldFileSize stays 0. Once the copy has begun
+        ' (Start disabled), error 53 is reported as a failure.
+        If Err.Number = 53 And cmdStartBackup.Enabled Then
             Resume Next
         End If
 

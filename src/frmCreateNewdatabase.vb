@@ -153,7 +153,7 @@ Friend Class frmCreateNewdatabase
 		'copy the empty RainDB one to this location and save the correct name
 		' in the new property info record.
 		'MS Access Database Containing NO Sites data and Securely Locked.
-		My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\" & "Empty_Rain.mdb", CStr(txtDirectory.Text & NewDBName), Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
+		My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\" & "Empty_Rain.mdb", CStr(txtDirectory.Text & NewDBName), Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 		'Set my new Database name
 		DataBaseName = txtDirectory.Text & NewDBName
 		
@@ -188,14 +188,15 @@ Friend Class frmCreateNewdatabase
 		
 		lblWait.Visible = False
 		
-		'Report success
-		CreateDB_Error = False
+		'Report success, unless the Property update failed
+		CreateDB_Error = (result = -999)
 		If CreateDB_Error Then Exit Sub
 		MsgBox("DataBase " & txtDirectory.Text & NewDBName & " was successfully created.", MsgBoxStyle.Information, "Create Database.")
 		Exit Sub
 		
 CreateError: 
 		'Report errors to the user
+		lblWait.Visible = False
 		MsgBox(Err.Number & ".  " & Err.Description & " (While creating a new cattle database).", MsgBoxStyle.Critical, "Error.")
 		CreateDB_Error = True
 		

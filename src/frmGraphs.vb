@@ -96,7 +96,7 @@ Friend Class frmGraphs
         TDF = MakeCrystalDate(CDate(DTPickerFrom.Value))
         TDF1 = MakeCrystalDate(CDate(DTPickerTo.Value))
         CrystalReport1.set_Formulas(0, "Title='" & CStr(DTPickerFrom.Value) & " to " & CStr(DTPickerTo.Value) & "'")
-        CrystalReport1.set_Formulas(1, "Owner='" & Property_name & "'")
+        CrystalReport1.set_Formulas(1, "Owner='" & Replace(Property_name, "'", "''") & "'")
         ' Crystal's "in ... to ..." range includes both end dates.
         CrystalReport1.SelectionFormula = "{Weather_Records.EventDate} in " & TDF & " to " & TDF1
         ' The day count includes both end dates. The 1st to the 31st of one month is 31 days and
@@ -174,7 +174,7 @@ DisplayError:
         TDF = MakeCrystalDate(AdjustForLocale("1/1/" & cmbYears(2).Text))
         TDF1 = MakeCrystalDate(AdjustForLocale("31/12/" & cmbYears(2).Text))
         CrystalReport1.set_Formulas(0, "Title='Year " & cmbYears(2).Text & "'")
-        CrystalReport1.set_Formulas(1, "Owner='" & Property_name & "'")
+        CrystalReport1.set_Formulas(1, "Owner='" & Replace(Property_name, "'", "''") & "'")
         CrystalReport1.SelectionFormula = "{Weather_Records.EventDate} in " & TDF & " to " & TDF1
         CrystalReport1.ReportFileName = My.Application.Info.DirectoryPath & "\rainfall_for_year" & Country_in_Filename & ".rpt"
         CrystalReport1.WindowTitle = "Printable version. (" & CrystalReport1.ReportFileName & ")"
@@ -220,7 +220,7 @@ DisplayError:
         ' without a title therefore clear slot 1 and the selection formula rather than inherit an
         ' earlier date range.
         CrystalReport1.set_Formulas(1, "")
-        CrystalReport1.set_Formulas(0, "Owner='" & Property_name & "'")
+        CrystalReport1.set_Formulas(0, "Owner='" & Replace(Property_name, "'", "''") & "'")
         CrystalReport1.SelectionFormula = ""
         CrystalReport1.ReportFileName = My.Application.Info.DirectoryPath & "\avg_rain_per_month" & Country_in_Filename & ".rpt"
         CrystalReport1.WindowTitle = "Printable version. (" & CrystalReport1.ReportFileName & ")"
@@ -259,7 +259,7 @@ DisplayError:
         CrystalReport1.set_DataFiles(0, DataBaseName)
         CrystalReport1.Password = vbLf & "YOUR_REPORT_PASSWORD"
         CrystalReport1.set_Formulas(1, "")
-        CrystalReport1.set_Formulas(0, "Owner='" & Property_name & "'")
+        CrystalReport1.set_Formulas(0, "Owner='" & Replace(Property_name, "'", "''") & "'")
         CrystalReport1.SelectionFormula = ""
         CrystalReport1.ReportFileName = My.Application.Info.DirectoryPath & "\times_rained_by_date" & Country_in_Filename & ".rpt"
         CrystalReport1.WindowTitle = "Printable version. (" & CrystalReport1.ReportFileName & ")"
@@ -372,7 +372,7 @@ DisplayError:
         ' The year is passed only as a formula value. The selection formula is cleared so no date
         ' range from another button carries over.
         CrystalReport1.set_Formulas(0, "Year='" & cmbYears(3).Text & "'")
-        CrystalReport1.set_Formulas(1, "Owner='" & Property_name & "'")
+        CrystalReport1.set_Formulas(1, "Owner='" & Replace(Property_name, "'", "''") & "'")
         CrystalReport1.SelectionFormula = ""
         CrystalReport1.ReportFileName = My.Application.Info.DirectoryPath & "\classic_rain_chart" & Country_in_Filename & ".rpt"
         CrystalReport1.WindowTitle = "Printable version. (" & CrystalReport1.ReportFileName & ")"
@@ -478,7 +478,7 @@ DisplayError:
         CrystalReport1.set_DataFiles(0, DataBaseName)
         CrystalReport1.Password = vbLf & "YOUR_REPORT_PASSWORD"
         CrystalReport1.set_Formulas(1, "")
-        CrystalReport1.set_Formulas(0, "Owner='" & Property_name & "'")
+        CrystalReport1.set_Formulas(0, "Owner='" & Replace(Property_name, "'", "''") & "'")
         CrystalReport1.SelectionFormula = ""
         CrystalReport1.ReportFileName = My.Application.Info.DirectoryPath & "\times_frost_by_date" & Country_in_Filename & ".rpt"
         CrystalReport1.WindowTitle = "Printable version. (" & CrystalReport1.ReportFileName & ")"
@@ -892,7 +892,7 @@ DisplayError:
 
         TotalTemp = 0
         If ds.Tables(0).Rows.Count <> 0 Then
-            ReDim MyChartdata(ds.Tables(0).Rows.Count - 1, 2)
+            ReDim MyChartdata(ds.Tables(0).Rows.Count - 1, 1)
 
             For i = 0 To ds.Tables(0).Rows.Count - 1
                 MyChartdata(i, 0) = "."
@@ -973,7 +973,7 @@ DisplayError:
         CrystalReport1.set_DataFiles(0, DataBaseName)
         CrystalReport1.Password = vbLf & "YOUR_REPORT_PASSWORD"
         CrystalReport1.set_Formulas(1, "")
-        CrystalReport1.set_Formulas(0, "Owner='" & Property_name & "'")
+        CrystalReport1.set_Formulas(0, "Owner='" & Replace(Property_name, "'", "''") & "'")
         CrystalReport1.SelectionFormula = ""
         CrystalReport1.ReportFileName = My.Application.Info.DirectoryPath & "\Rain_totals_by_month_and_year" & Country_in_Filename & ".rpt"
         CrystalReport1.WindowTitle = "Printable version. (" & CrystalReport1.ReportFileName & ")"

@@ -11,7 +11,7 @@ Public Class frmWeathRecords
     Dim Already_IN_CV_routine As Boolean = False
     ''' <summary>
     ''' Set by CreateBlankRecordsForYear. LoadScreenRecords refills only while this is False, so a
-    ''' failed creation does not loop back to LoadRecs for ever.
+    ''' failed or skipped creation does not loop back to LoadRecs for ever.
     ''' </summary>
     Dim RecCreationError As Boolean = False
 
@@ -80,11 +80,11 @@ LoadRecs:
         Exit Sub
 LoadError:
         MsgBox("Error " & Err.Number & ". " & Err.Description & " (while loading screen Records).")
-        Resume Next
+        Exit Sub
     End Sub
 
     ''' <summary>
-    ''' Adds an empty row for every day of Yr (365 or 366) and writes them in one Update.
+    ''' Adds an empty row for every day of Yr (365 or 366) not yet on file and writes them in one Update.
     ''' </summary>
     Private Sub CreateBlankRecordsForYear(ByVal Yr As String)
         Dim myCmd As OleDbCommandBuilder = Nothing
@@ -106,6 +106,7 @@ LoadError:
             ' More than 360 rows is taken as a year already filled in, and no rows are added.
             If ds.Tables(0).Rows.Count > 360 Then
                 'Too many records.
+                RecCreationError = True
                 GoTo CloseRS
             End If
         End If
@@ -114,7 +115,7 @@ LoadError:
                 'Day Loop
                 dr = ds.Tables(0).NewRow
                 dr("EventDate") = AdjustForLocale(day & "/" & month & "/" & Yr)
-                ds.Tables(0).Rows.Add(dr)
+                If ds.Tables(0).Select("EventDate = #" & SQLformatDate(dr("EventDate")) & "#").Length = 0 Then ds.Tables(0).Rows.Add(dr)
             Next day
         Next month
         ' The command builder derives the INSERT from the SELECT above. Brackets quote Access

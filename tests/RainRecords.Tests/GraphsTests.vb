@@ -97,7 +97,7 @@ Public Class GraphsTests
   <Fact>
   Public Sub J22_PeriodChartAndReport_RefusesReversedDatesAndDryPeriods()
     FreshDatabase()
-    SetOwner("Redgum Downs")
+    SetOwner("O''Brien Downs")
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm, Min_Temp, Max_Temp, Frost) VALUES (#3/5/2024#, 12.5, 3, 20, 'Y')")
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm) VALUES (#3/9/2024#, 0)")
     Dim f As frmGraphs = OpenGraphs()
@@ -124,7 +124,8 @@ Public Class GraphsTests
     Assert.StartsWith(Report("rain_for_month"), Text)
     Assert.Contains("Data file 0: " & DataBaseName, Text)
     Assert.Contains("Formula 0: Title='" & CStr(#3/1/2024#) & " to " & CStr(#3/31/2024#) & "'", Text)
-    Assert.Contains("Formula 1: Owner='Redgum Downs'", Text)
+    ' The quote in the owner's name is doubled inside the formula's string.
+    Assert.Contains("Formula 1: Owner='O''Brien Downs'", Text)
     Assert.EndsWith("Selection formula: {Weather_Records.EventDate} in Date(2024,03,01) to Date(2024,03,31)", Text)
     Assert.Equal(2, Seen.Count)
     AssertNoUnexpected()

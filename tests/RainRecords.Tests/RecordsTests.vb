@@ -261,6 +261,20 @@ Public Class RecordsTests
     LeaveYearBox(f, CStr(Yr))
     Assert.Equal(ThisYear, RowsOf(CStr(Yr)))
     Assert.Equal(ThisYear + 366, RowsOf(""))
+    ' A year with some days on file gets only the missing ones.
+    Exec("INSERT INTO Weather_Records (EventDate, Rain_mm) VALUES (#1/2/2001#, 4)")
+    LeaveYearBox(f, "2001")
+    Assert.Equal(365L, RowsOf("2001"))
+    Assert.Equal(4.0, CDbl(Query("SELECT Rain_mm FROM Weather_Records WHERE EventDate = '" & DayText(2001, 1, 2) & "'")))
+    ' Twice-daily rows for a year, none in the month on screen: the month stays empty, with no
+    ' endless refill (were there one, the timer's row would end it and show in the grid).
+    SeedYear(2002)
+    Exec("INSERT INTO Weather_Records (EventDate) SELECT datetime(EventDate, '+18 hours') FROM Weather_Records WHERE EventDate LIKE '2002%'")
+    Exec("DELETE FROM Weather_Records WHERE EventDate LIKE '2002-" & Mth.ToString("00") & "%'")
+    Using Watchdog As New Threading.Timer(Sub(s) Query("INSERT INTO Weather_Records (EventDate) VALUES ('" & DayText(2002, Mth, 1) & "')"), Nothing, 15000, Threading.Timeout.Infinite)
+      LeaveYearBox(f, "2002")
+    End Using
+    Assert.Equal(0, f.Weather_RecordsDGView.Rows.Count)
     NoUnexpected()
     f.Close()
   End Sub
@@ -323,6 +337,18 @@ Public Class BackupRestoreTests
     Assert.Equal("Backup.|The Backup is completed.", LastSeen())
     Assert.Equal(File.ReadAllBytes(Path.Combine(DbFolder, "Rain.mdb")), File.ReadAllBytes(Path.Combine(Dest, "Rain.mdb")))
     Assert.True(b.IsDisposed)
+    ' With the database gone, the failed copy is reported and the form stays.
+    File.Delete(Path.Combine(DbFolder, "Rain.mdb"))
+    Dest = NewFolder()
+    b = New frmBackup
+    b.Show()
+    PickFolder(b.FolderBrowserDialog1, b.cmdSelectFolder, Dest)
+    Answer("OK")
+    b.cmdStartBackup.PerformClick()
+    Assert.EndsWith(" (while creating the backup).", LastSeen())
+    Assert.True(b.Visible AndAlso b.cmdStartBackup.Enabled)
+    Assert.False(File.Exists(Path.Combine(Dest, "Rain.mdb")))
+    b.Close()
     NoUnexpected()
   End Sub
 

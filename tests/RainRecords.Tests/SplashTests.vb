@@ -414,6 +414,15 @@ Public Class SplashJobTests
       Assert.Equal(Current, DataBaseName)
       Assert.Equal(1, Directory.GetFiles(Folder).Length)
       Assert.True(CreateDB_Error)
+      ' A failed Property update (no registration number read) is not reported as a success.
+      RegoNumber = ""
+      c.txtDB_Name.Text = "Failing"
+      LeaveBox(c.txtDB_Name, c.txtDescriptive)
+      Answer("OK", "OK")
+      c.cmdCreate.PerformClick()
+      Assert.Equal("Failed|Failed updating Property table with new data.", LastSeen())
+      Assert.True(CreateDB_Error)
+      NoSurprises()
     Finally
       c.Close()
     End Try
