@@ -90,7 +90,7 @@ Error_Entry:
             lblProcessing.Visible = False
             If Err.Number = 70 Then
                 MsgBox("The system may have the " & Restore_To_directory & File_To_Backup & _
-                       " database open elsewhere, and so the Restore cannot take place at present.", 0 + 48, "Permission denied.")
+                       " database open elsewhere, and so the Restore cannot take place at present.", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Permission denied.")
             Else
                 MsgBox(CStr(Err.Number) & ". " & Err.Description & " (while doing the Restore).")
                 Do_Not_Quit = True
