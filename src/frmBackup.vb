@@ -29,17 +29,13 @@ Public Class frmBackup
     End Sub
 
     Private Sub cmdStartBackup_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdStartBackup.Click
-        On Error GoTo L1
+        On Error GoTo ErrHandler
 
-        Dim Res As Boolean = False
         Dim lngFileSize As Long
         Dim lngFreeSpace As Long
         Dim lngOldFileSize As Long
         Dim strFile As String
 
-
-        Dim blnExists As Boolean
-        blnExists = False
 
         If Directory = "" Then
             Beep()
@@ -127,14 +123,14 @@ Public Class frmBackup
         cmdQuit_Click(cmdQuit, New System.EventArgs())
         Exit Sub
 
-L0:
+ExitHandler:
 
         Me.Cursor = System.Windows.Forms.Cursors.Default
         cmdStartBackup.Enabled = True
         cmdQuit.Enabled = True
         Exit Sub
 
-L1:
+ErrHandler:
 
         ' When no earlier backup is at the destination, reading its length raises error 53, and
         ' execution resumes at the next line, so lngOldFileSize stays 0. Once the copy has begun
@@ -149,8 +145,8 @@ L1:
         Else
             MsgBox(CStr(Err.Number) & ". " & Err.Description & " (while creating the backup).")
         End If
-        ' L0 restores the cursor and re-enables the buttons so the user can try again.
-        Resume L0
+        ' ExitHandler restores the cursor and re-enables the buttons so the user can try again.
+        Resume ExitHandler
 
     End Sub
     Private Sub cmdQuit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdQuit.Click
