@@ -111,7 +111,7 @@ LoadError:
             End If
         End If
         For month As Short = 1 To 12  'Month loop
-            For day As Short = 1 To Date.DaysInMonth(CInt(Yr), CInt(Trim(CStr(month))))
+            For day As Short = 1 To Date.DaysInMonth(CInt(Yr), month)
                 'Day Loop
                 dr = ds.Tables(0).NewRow
                 dr("EventDate") = AdjustForLocale(day & "/" & month & "/" & Yr)
@@ -179,9 +179,7 @@ CreateError:
         SQL = "Select * FROM Weather_Records ORDER BY EventDate"
         da = New OleDbDataAdapter(SQL, RainDB_Connectionstring)
         da.Fill(ds)
-        Dim Temp As String
         If ds.Tables(0).Rows.Count > 0 Then
-            Temp = ds.Tables(0).Rows(0).Item("EventDate").ToString
             ' The year is set before the month, so the load raised by the month change uses the
             ' new year.
             Me.cmbYears.Text = CStr(Year(CDate(ds.Tables(0).Rows(0).Item("EventDate"))))
