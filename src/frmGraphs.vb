@@ -93,8 +93,8 @@ Friend Class frmGraphs
 
         Dim TDF, TDF1 As String
 
-        TDF = MakeCrystalDate(CDate(DTPickerFrom.Value))
-        TDF1 = MakeCrystalDate(CDate(DTPickerTo.Value))
+        TDF = MakeCrystalDate(DTPickerFrom.Value)
+        TDF1 = MakeCrystalDate(DTPickerTo.Value)
         CrystalReport1.set_Formulas(0, "Title='" & CStr(DTPickerFrom.Value) & " to " & CStr(DTPickerTo.Value) & "'")
         CrystalReport1.set_Formulas(1, "Owner='" & Replace(Property_name, "'", "''") & "'")
         ' Crystal's "in ... to ..." range includes both end dates.
@@ -102,13 +102,13 @@ Friend Class frmGraphs
         ' The day count includes both end dates. The 1st to the 31st of one month is 31 days and
         ' uses the daily report; 90 days picks weekly totals, 200 days fortnightly, and 270 or
         ' more monthly.
-        If DateDiff(Microsoft.VisualBasic.DateInterval.Day, CDate(DTPickerFrom.Value), CDate(DTPickerTo.Value)) + 1 < 60 Then
+        If DateDiff(Microsoft.VisualBasic.DateInterval.Day, DTPickerFrom.Value, DTPickerTo.Value) + 1 < 60 Then
             CrystalReport1.ReportFileName = My.Application.Info.DirectoryPath & "\rain_for_month" & Country_in_Filename & ".rpt"
         Else
-            If DateDiff(Microsoft.VisualBasic.DateInterval.Day, CDate(DTPickerFrom.Value), CDate(DTPickerTo.Value)) + 1 < 180 Then
+            If DateDiff(Microsoft.VisualBasic.DateInterval.Day, DTPickerFrom.Value, DTPickerTo.Value) + 1 < 180 Then
                 CrystalReport1.ReportFileName = My.Application.Info.DirectoryPath & "\Week_rain_totals" & Country_in_Filename & ".rpt"
             Else
-                If DateDiff(Microsoft.VisualBasic.DateInterval.Day, CDate(DTPickerFrom.Value), CDate(DTPickerTo.Value)) + 1 < 270 Then
+                If DateDiff(Microsoft.VisualBasic.DateInterval.Day, DTPickerFrom.Value, DTPickerTo.Value) + 1 < 270 Then
                     CrystalReport1.ReportFileName = My.Application.Info.DirectoryPath & "\Fortnight_rain_totals" & Country_in_Filename & ".rpt"
                 Else
                     CrystalReport1.ReportFileName = My.Application.Info.DirectoryPath & "\month_rain_totals" & Country_in_Filename & ".rpt"
@@ -286,7 +286,7 @@ DisplayError:
         Dim ds As DataSet
         Dim CBR As OleDb.OleDbCommandBuilder
         Dim m As String
-        Dim Col As Int32
+        Dim DayRow As Int32
         Dim i As Long
         Dim rainfordate As Single
 
@@ -316,12 +316,12 @@ DisplayError:
                 m = MonthName(Month(CDate(ds.Tables("RainRecs").Rows(i).Item("EventDate"))), True)
 
                 'Get the correct row for no of days.
-                Col = Microsoft.VisualBasic.DateAndTime.Day(CDate(ds.Tables("RainRecs").Rows(i).Item("EventDate"))) - 1
+                DayRow = Microsoft.VisualBasic.DateAndTime.Day(CDate(ds.Tables("RainRecs").Rows(i).Item("EventDate"))) - 1
                 ' The row is the day of the month less one and the column is the locale's short
                 ' month name, so rain on the 15th of March adds 1 to row 14, column "Mar" in
                 ' English. The Totals table must give a row for each of days 1 to 31, in that
                 ' order from SELECT *, and a column for each short month name.
-                ds.Tables("Totals").Rows(Col).Item(m) = ds.Tables("Totals").Rows(Col).Item(m) + 1
+                ds.Tables("Totals").Rows(DayRow).Item(m) = ds.Tables("Totals").Rows(DayRow).Item(m) + 1
             End If
         Next i
 
@@ -399,7 +399,7 @@ DisplayError:
         Dim ds As DataSet
         Dim CBR As OleDb.OleDbCommandBuilder
         Dim m As String
-        Dim Col As Int32
+        Dim DayRow As Int32
         Dim i As Long
         Dim rainfordate As Single
 
@@ -433,10 +433,10 @@ DisplayError:
                 m = MonthName(Month(CDate(ds.Tables("RainRecs").Rows(i).Item("EventDate"))), True)
 
                 'Get the correct row for no of days.
-                Col = Microsoft.VisualBasic.DateAndTime.Day(CDate(ds.Tables("RainRecs").Rows(i).Item("EventDate"))) - 1
+                DayRow = Microsoft.VisualBasic.DateAndTime.Day(CDate(ds.Tables("RainRecs").Rows(i).Item("EventDate"))) - 1
                 ' Stores the day's rain amount, not a count. A second record for the same date
                 ' overwrites the first instead of adding to it.
-                ds.Tables("Totals").Rows(Col).Item(m) = ds.Tables("RainRecs").Rows(i).Item("Rain_mm")
+                ds.Tables("Totals").Rows(DayRow).Item(m) = ds.Tables("RainRecs").Rows(i).Item("Rain_mm")
             End If
         Next i
 
@@ -505,7 +505,7 @@ DisplayError:
         Dim ds As DataSet
         Dim CBR As OleDb.OleDbCommandBuilder
         Dim m As String
-        Dim Col As Int32
+        Dim DayRow As Int32
         Dim i As Long
 
         CBR = Nothing
@@ -533,8 +533,8 @@ DisplayError:
                     m = MonthName(Month(CDate(ds.Tables("RainRecs").Rows(i).Item("EventDate"))), True)
 
                     'Get the correct row for no of days.
-                    Col = Microsoft.VisualBasic.DateAndTime.Day(CDate(ds.Tables("RainRecs").Rows(i).Item("EventDate"))) - 1
-                    ds.Tables("Totals").Rows(Col).Item(m) = ds.Tables("Totals").Rows(Col).Item(m) + 1
+                    DayRow = Microsoft.VisualBasic.DateAndTime.Day(CDate(ds.Tables("RainRecs").Rows(i).Item("EventDate"))) - 1
+                    ds.Tables("Totals").Rows(DayRow).Item(m) = ds.Tables("Totals").Rows(DayRow).Item(m) + 1
                 End If
             End If
         Next i
@@ -586,8 +586,6 @@ DisplayError:
 
         da = New OleDb.OleDbDataAdapter(SQL, RainDB_Connectionstring)
         da.Fill(ds)
-        Dim RainForPeriod As Single
-        RainForPeriod = 0
         If ds.Tables(0).Rows.Count < 1 Then
             GoTo CloseandExit ' Nothing found to add up.
         End If
@@ -941,13 +939,11 @@ DisplayError:
     End Sub
 
     Private Sub Label7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label7.Click
-        Dim lngRetval As Long
-
         MsgBox(Prompts(18), MsgBoxStyle.Information + MsgBoxStyle.OKOnly, "")
         Me.Cursor = Cursors.WaitCursor
         ' The mailto: prefix hands the address to the default mail program, and 1 asks for a
         ' normally shown window.
-        lngRetval = ShellExecute(0, "open", "mailto:" & PG_Email, "", "", 1)
+        ShellExecute(0, "open", "mailto:" & PG_Email, "", "", 1)
         Me.Cursor = Cursors.Default
     End Sub
 
