@@ -153,7 +153,7 @@ Friend Class frmCreateNewdatabase
 		'copy the empty RainDB one to this location and save the correct name
 		' in the new property info record.
 		'MS Access Database Containing NO Sites data and Securely Locked.
-		My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\" & "Empty_Rain.mdb", CStr(txtDirectory.Text & NewDBName), Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+		My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\" & "Empty_Rain.mdb", txtDirectory.Text & NewDBName, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 		'Set my new Database name
 		DataBaseName = txtDirectory.Text & NewDBName
 		
@@ -206,13 +206,11 @@ CreateError:
 		'Purpose:  Called when user selectes a directory.
 		'Alter the directory picture.  Store new path in the text box
 		
-		Dim currentFolder As String
 		' The path comes from the highlighted entry. A DirListIndex of -1 gives the folder that is
 		' currently open.
 		Directory = Dir1.DirList(Dir1.DirListIndex)
 		
-		currentFolder = Directory
-		txtDirectory.Text = currentFolder
+		txtDirectory.Text = Directory
 		
 	End Sub
 	
@@ -228,14 +226,11 @@ CreateError:
 		'Alter the drive picture.  Store new path in the text box
 		On Error GoTo Err_Drive1
 		
-		Dim currentFolder As String
-		
 		' If the drive cannot be read, the error handler puts Drive1 back on Dir1's drive and
 		' txtDirectory keeps its previous value.
 		Dir1.Path = Drive1.Drive
 		Directory = Dir1.DirList(Dir1.DirListIndex)
-		currentFolder = Directory
-		txtDirectory.Text = currentFolder
+		txtDirectory.Text = Directory
 		Exit Sub
 		
 Err_Drive1: 
