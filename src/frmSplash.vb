@@ -27,7 +27,7 @@ Friend Class frmSplash
 		If CountryLocale = "1" Or CountryLocale = "2" Then Country_in_Filename = "_US" ''Filename for USA
 		'Set version values for form display
 
-        D = FormatDateTime(DateAdd(Microsoft.VisualBasic.DateInterval.Day, My.Application.Info.Version.Build, #1/1/2000#), Microsoft.VisualBasic.DateFormat.ShortDate).ToString
+        D = FormatDateTime(DateAdd(Microsoft.VisualBasic.DateInterval.Day, My.Application.Info.Version.Build, #1/1/2000#), Microsoft.VisualBasic.DateFormat.ShortDate)
         Dim V As String = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Build & " (" & D & ")"
         Me.Text = My.Application.Info.ProductName & " " & V
         lblVersion.Text = Prompts(3) & " " & V
