@@ -67,7 +67,7 @@ Public Class GraphsTests
   End Sub
 
   <Fact>
-  Public Sub J21_Opening_LoadsBothYearListsAndChartsThisYearsRainByMonth()
+  Public Sub Opening_LoadsBothYearListsAndChartsThisYearsRainByMonth()
     FreshDatabase()
     Dim Y As Integer = Year(Today)
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm) VALUES (#1/3/" & Y & "#, 10)")
@@ -95,7 +95,7 @@ Public Class GraphsTests
   End Sub
 
   <Fact>
-  Public Sub J22_PeriodChartAndReport_RefusesReversedDatesAndDryPeriods()
+  Public Sub PeriodChartAndReport_RefusesReversedDatesAndDryPeriods()
     FreshDatabase()
     SetOwner("O''Brien Downs")
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm, Min_Temp, Max_Temp, Frost) VALUES (#3/5/2024#, 12.5, 3, 20, 'Y')")
@@ -132,7 +132,7 @@ Public Class GraphsTests
   End Sub
 
   <Fact>
-  Public Sub J23_YearChartAndReport_RefusesNoYearAndDryYear()
+  Public Sub YearChartAndReport_RefusesNoYearAndDryYear()
     FreshDatabase()
     SetOwner("Redgum Downs")
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm) VALUES (#7/1/2023#, 0)")
@@ -166,7 +166,7 @@ Public Class GraphsTests
   End Sub
 
   <Fact>
-  Public Sub J24_AverageRainPerMonthChartAndReport_NoRecordsRefused_NoPeriodCarriedOver()
+  Public Sub AverageRainPerMonthChartAndReport_NoRecordsRefused_NoPeriodCarriedOver()
     FreshDatabase()
     SetOwner("Redgum Downs")
     Dim f As frmGraphs = OpenGraphs()
@@ -196,7 +196,7 @@ Public Class GraphsTests
   End Sub
 
   <Fact>
-  Public Sub J25_TimesRainedByDate_CountsWetDaysPerDayAndMonth()
+  Public Sub TimesRainedByDate_CountsWetDaysPerDayAndMonth()
     FreshDatabase()
     Dim f As frmGraphs = OpenGraphs()
     Answer("OK")
@@ -221,7 +221,7 @@ Public Class GraphsTests
   End Sub
 
   <Fact>
-  Public Sub J26_ClassicRainChart_HoldsEachWetDaysRainOfTheSecondListsYear()
+  Public Sub ClassicRainChart_HoldsEachWetDaysRainOfTheSecondListsYear()
     FreshDatabase()
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm) VALUES (#3/5/2023#, 1)")
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm) VALUES (#3/5/2024#, 12.5)")
@@ -241,7 +241,7 @@ Public Class GraphsTests
   End Sub
 
   <Fact>
-  Public Sub J27_TimesFrostByDate_CountsFrostDays()
+  Public Sub TimesFrostByDate_CountsFrostDays()
     FreshDatabase()
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm, Frost) VALUES (#6/5/2023#, 0, 'Y')")
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm, Frost) VALUES (#6/5/2024#, 0, 'y')")
@@ -258,7 +258,7 @@ Public Class GraphsTests
   End Sub
 
   <Fact>
-  Public Sub J28_MinAndMaxTemperatureLineChartsForThePeriod()
+  Public Sub MinAndMaxTemperatureLineChartsForThePeriod()
     FreshDatabase()
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm, Min_Temp, Max_Temp) VALUES (#3/5/2024#, 0, 3, 20)")
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm, Min_Temp, Max_Temp) VALUES (#3/6/2024#, 0, -1, 18)")
@@ -283,7 +283,7 @@ Public Class GraphsTests
   End Sub
 
   <Fact>
-  Public Sub J29_ClickingTheChartCyclesTheChartTypes()
+  Public Sub ClickingTheChartCyclesTheChartTypes()
     FreshDatabase()
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm) VALUES (#1/3/" & Year(Today) & "#, 10)")
     Dim f As frmGraphs = OpenGraphs()
@@ -300,7 +300,7 @@ Public Class GraphsTests
   End Sub
 
   <Fact>
-  Public Sub J30_TotalRainByMonthAndYearReport()
+  Public Sub TotalRainByMonthAndYearReport()
     FreshDatabase()
     SetOwner("Redgum Downs")
     Dim f As frmGraphs = OpenGraphs()
@@ -313,7 +313,7 @@ Public Class GraphsTests
   End Sub
 
   <Fact>
-  Public Sub J31_EmailLabel_ShowsMessageThenOpensMailProgramOnSupportAddress()
+  Public Sub EmailLabel_ShowsMessageThenOpensMailProgramOnSupportAddress()
     FreshDatabase()
     Dim Bin As String = Path.Combine(Path.GetTempPath(), "xdg" & Guid.NewGuid().ToString("N"))
     Directory.CreateDirectory(Bin)
@@ -345,7 +345,7 @@ Public Class GraphsTests
   End Function
 
   <Fact>
-  Public Sub J32_TrialLimit_EveryReportButtonShowsTheTrialMessage()
+  Public Sub TrialLimit_EveryReportButtonShowsTheTrialMessage()
     FreshDatabase()
     Exec("INSERT INTO Weather_Records (EventDate, Rain_mm) VALUES (#1/3/" & Year(Today) & "#, 10)")
     DemoSystem = True

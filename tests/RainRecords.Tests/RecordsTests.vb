@@ -83,7 +83,7 @@ Public Class RecordsTests
   ReadOnly NextMth As Integer = Month(Today) Mod 12 + 1
 
   <Fact>
-  Public Sub J12_OpensOnThisMonthWithBlankRowsForTheYearInDateOrder()
+  Public Sub OpensOnThisMonthWithBlankRowsForTheYearInDateOrder()
     FreshDatabase()
     SeedYear(2019)
     Dim f As New frmWeathRecords
@@ -108,7 +108,7 @@ Public Class RecordsTests
   End Sub
 
   <Fact>
-  Public Sub J13_GridEditsAreSavedOnMonthAndYearChangeAndClosing_BadFrostRefused()
+  Public Sub GridEditsAreSavedOnMonthAndYearChangeAndClosing_BadFrostRefused()
     FreshDatabase()
     Dim f As New frmWeathRecords
     f.Show()
@@ -130,7 +130,7 @@ Public Class RecordsTests
   End Sub
 
   <Fact>
-  Public Sub J14_YearBoxRefusesBadYearsAndMakesBlankRowsForANewOne()
+  Public Sub YearBoxRefusesBadYearsAndMakesBlankRowsForANewOne()
     FreshDatabase()
     Dim f As New frmWeathRecords
     f.Show()
@@ -153,7 +153,7 @@ Public Class RecordsTests
   End Sub
 
   <Fact>
-  Public Sub J15_FirstMonthOnFile()
+  Public Sub FirstMonthOnFile()
     FreshDatabase()
     SeedYear(2019)
     Dim f As New frmWeathRecords
@@ -170,7 +170,7 @@ Public Class RecordsTests
   End Sub
 
   <Fact>
-  Public Sub J16_BlanksTheMonthOnScreenAfterYes()
+  Public Sub BlanksTheMonthOnScreenAfterYes()
     FreshDatabase()
     Dim f As New frmWeathRecords
     f.Show()
@@ -189,7 +189,7 @@ Public Class RecordsTests
   End Sub
 
   <Fact>
-  Public Sub J17_DeletesAYearReportsTheCountAndRefreshesTheYearList()
+  Public Sub DeletesAYearReportsTheCountAndRefreshesTheYearList()
     FreshDatabase()
     SeedYear(2019)
     Dim f As New frmWeathRecords
@@ -206,7 +206,7 @@ Public Class RecordsTests
   End Sub
 
   <Fact>
-  Public Sub J18_GraphsAndBackupButtonsOpenThoseWindows()
+  Public Sub GraphsAndBackupButtonsOpenThoseWindows()
     FreshDatabase()
     Dim f As New frmWeathRecords
     f.Show()
@@ -317,7 +317,7 @@ Public Class BackupRestoreTests
   Inherits RecordsTestBase
 
   <Fact>
-  Public Sub J19_BackupAsksForAFolderThenCopiesTheDatabaseOverAnOlderCopy()
+  Public Sub BackupAsksForAFolderThenCopiesTheDatabaseOverAnOlderCopy()
     Dim DbFolder As String = FreshDatabase()
     Dim Dest As String = NewFolder()
     File.WriteAllText(Path.Combine(Dest, "Rain.mdb"), "an older backup")
@@ -370,7 +370,7 @@ Public Class BackupRestoreTests
   End Sub
 
   <Fact>
-  Public Sub J20_RestoreAsksForTheFromFolderThenCopiesIntoTheDatabasesFolderAndCloses()
+  Public Sub RestoreAsksForTheFromFolderThenCopiesIntoTheDatabasesFolderAndCloses()
     Dim DbFolder As String = FreshDatabase()
     Dim Src As String = NewFolder()
     Exec("UPDATE Property SET PropertyName = 'Backed up Farm'")

@@ -5,7 +5,7 @@ Imports RainRecords
 Public Class SplashTests
 
   <Fact>
-  Public Sub J1_Start_MakesRainMdbFromTemplateAndShowsIt()
+  Public Sub Start_MakesRainMdbFromTemplateAndShowsIt()
     Dim Db As String = Path.Combine(ProgramFolder, "Rain.mdb")
     File.Delete(Db)
     Answer()
@@ -24,7 +24,7 @@ Public Class SplashTests
 End Class
 
 ''' <summary>
-''' The main window's jobs after the start (J2-J11) and the rules they rest on. Each test shows
+''' The main window's jobs after the start and the rules they rest on. Each test shows
 ''' the main window (its Load opens Rain.mdb beside the program), then makes a fresh database the
 ''' one in use and works the window's controls.
 ''' </summary>
@@ -104,7 +104,7 @@ Public Class SplashJobTests
   End Sub
 
   <Fact>
-  Public Sub J2_PropertyName_LeavingTheBoxStoresIt()
+  Public Sub PropertyName_LeavingTheBoxStoresIt()
     Dim f As frmSplash = Splash()
     f.txtCompanyName.Text = "O'Brien's Creek"
     LeaveBox(f.txtCompanyName, f.cmdProceed)
@@ -117,7 +117,7 @@ Public Class SplashJobTests
   End Sub
 
   <Fact>
-  Public Sub J3_RegistrationNumber_LeavingTheBoxStoresItAndRereadsTheState()
+  Public Sub RegistrationNumber_LeavingTheBoxStoresItAndRereadsTheState()
     Dim f As frmSplash = Splash()
     Assert.True(DemoSystem)
     f.txtRegoNumber.Text = "98789"
@@ -131,7 +131,7 @@ Public Class SplashJobTests
   End Sub
 
   <Fact>
-  Public Sub J4_Proceed_RefusedForThePlaceholderElseOpensWeatherRecords()
+  Public Sub Proceed_RefusedForThePlaceholderElseOpensWeatherRecords()
     Dim f As frmSplash = Splash()
     Dim Opened As Boolean = False
     WhenShown(Of frmWeathRecords)(Sub(w) Opened = True)
@@ -148,7 +148,7 @@ Public Class SplashJobTests
   End Sub
 
   <Fact>
-  Public Sub J5_Quit_CountsAUseAndCompactsOnTheHundredth()
+  Public Sub Quit_CountsAUseAndCompactsOnTheHundredth()
     Dim Folder As String = Nothing
     Dim f As frmSplash = Splash(Folder)
     Dim Shown As Boolean = False
@@ -187,7 +187,7 @@ Public Class SplashJobTests
   End Sub
 
   <Fact>
-  Public Sub J6_WebLinkAndUpdateMenu_OpenTheVendorsPages()
+  Public Sub WebLinkAndUpdateMenu_OpenTheVendorsPages()
     Dim Folder As String = Nothing
     Dim f As frmSplash = Splash(Folder)
     Dim Bin As String = Path.Combine(Folder, "bin")
@@ -219,7 +219,7 @@ Public Class SplashJobTests
   End Sub
 
   <Fact>
-  Public Sub J7_Register_ShowsTermsAndRegistersOrRefusesTheName()
+  Public Sub Register_ShowsTermsAndRegistersOrRefusesTheName()
     Dim f As frmSplash = Splash()
     Exec("UPDATE Property SET Registered_name = 'Jones Pty'")
     Dim Terms As String = "", Price As String = "", StoredName As String = ""
@@ -257,7 +257,7 @@ Public Class SplashJobTests
   End Sub
 
   <Fact>
-  Public Sub J8_OrderForm_OpensFromTheRegistrationForm()
+  Public Sub OrderForm_OpensFromTheRegistrationForm()
     Dim f As frmSplash = Splash()
     Dim OrderText As String = ""
     Dim RegoOpen As Boolean = True
@@ -277,7 +277,7 @@ Public Class SplashJobTests
   End Sub
 
   <Fact>
-  Public Sub J9_AboutBox_ShowsProductVersionAndCopyright()
+  Public Sub AboutBox_ShowsProductVersionAndCopyright()
     Dim f As frmSplash = Splash()
     Dim Texts As String = ""
     WhenShown(Of frmAbout)(
@@ -314,7 +314,7 @@ Public Class SplashJobTests
   End Function
 
   <Fact>
-  Public Sub J10_SelectDatabase_RefusesTemplateCancelKeepsChosenOneUpdated()
+  Public Sub SelectDatabase_RefusesTemplateCancelKeepsChosenOneUpdated()
     Dim Folder As String = Nothing
     Dim f As frmSplash = Splash(Folder)
     Dim Current As String = DataBaseName
@@ -349,7 +349,7 @@ Public Class SplashJobTests
   End Sub
 
   <Fact>
-  Public Sub J11_CreateDatabase_CopiesTemplateIntoChosenFolderAndUsesIt()
+  Public Sub CreateDatabase_CopiesTemplateIntoChosenFolderAndUsesIt()
     Dim Folder As String = Nothing
     Dim f As frmSplash = Splash(Folder)
     Dim Sites As String = Path.Combine(Folder, "sites")
