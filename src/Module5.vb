@@ -11,7 +11,6 @@ Module Module5
     On Error GoTo errLbl
     Dim objOLECmdText As OleDbCommand
     Dim objOLEConnection As OleDbConnection
-    Dim k As Long
     Dim LineNo As Short
 
     CreateQueryNew = False
@@ -25,13 +24,13 @@ Module Module5
     ' LineNo marks the running step so the handler can tell a failed drop from a failed create.
     LineNo = 10
     objOLECmdText.CommandText = "DROP VIEW " & strQryName
-    k = objOLECmdText.ExecuteNonQuery()
+    objOLECmdText.ExecuteNonQuery()
 resumeLbl:
 
     LineNo = 20
     strSQL = "CREATE PROC " & strQryName & " AS " & strSQL
     objOLECmdText.CommandText = strSQL
-    k = objOLECmdText.ExecuteNonQuery()
+    objOLECmdText.ExecuteNonQuery()
 
     CreateQueryNew = True
 
